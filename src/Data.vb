@@ -139,7 +139,7 @@ Module Data
 
     End Sub
 
-    Private Function RestoreResultEntry(ByVal FullName As String) As ResultCacheEntry
+    Public Function RestoreResultEntry(ByVal FullName As String) As ResultCacheEntry
         Try
             Dim rce As ResultCacheEntry = LoadResults(FullName)
 
@@ -382,10 +382,51 @@ Module Data
         Dim dsConfig As New DataSet
 
         Try
-            If Dir(sAppPath & "UserData.xml") = Nothing Then Exit Sub
+            If Dir(sAppPath & "UserData.XML") = Nothing Then Exit Sub
 
             dsConfig.ReadXml(sAppPath & "UserData.XML")
             LoadMisc(dsConfig)
+
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    '//reads the Misc rows in the order SaveMisc writes them
+    Private Sub LoadMisc(ByVal dsConfig As DataSet)
+        Dim dtMisc As DataTable = dsConfig.Tables("Misc")
+        Dim sXY() As String
+
+        Try
+            'which browser do we use
+            DefaultBrowser = InStr("LEFOKC", GetValue(dtMisc, 0, "E")) - 1
+
+            sXY = Split(GetValue(dtMisc, 1, "0.0"), ".")
+            ResultsFindLocation = New Point(Val(sXY(0)), Val(sXY(1)))
+
+            RestoreFieldIndex("txtAllWords", GetValue(dtMisc, 2, -1))
+            RestoreFieldIndex("txtNoneWords", GetValue(dtMisc, 3, -1))
+            RestoreFieldIndex("txtInTitle", GetValue(dtMisc, 4, -1))
+            RestoreFieldIndex("txtCity", GetValue(dtMisc, 5, -1))
+            SetCboByIndex(FindControl("cboState", My.Forms.frmJobFinder.pnlSearchForm), GetValue(dtMisc, 6, -1))
+            RestoreFieldIndex("txtZip", GetValue(dtMisc, 7, -1))
+            SetCboByIndex(FindControl("cboJobType", My.Forms.frmJobFinder.pnlSearchForm), GetValue(dtMisc, 8, -1))
+            SetCboByIndex(FindControl("cboRadius", My.Forms.frmJobFinder.pnlSearchForm), GetValue(dtMisc, 9, -1))
+            SetCboByIndex(FindControl("cboAge", My.Forms.frmJobFinder.pnlSearchForm), GetValue(dtMisc, 10, -1))
+
+            'form position and size
+            With My.Forms.frmJobFinder
+                .Location = New Point(GetValue(dtMisc, 11, .Left), GetValue(dtMisc, 12, .Top))
+                FormSize = New Size(GetValue(dtMisc, 13, .Width), GetValue(dtMisc, 14, .Height))
+                .Size = FormSize
+            End With
+
+            bAutoFind = (GetValue(dtMisc, 15) = "T")
+            CacheTargetIndex = GetValue(dtMisc, 16, -1)
+            bBlockPops = (GetValue(dtMisc, 17) = "T")
+            ResultsDest = InStr("LEFOKC", GetValue(dtMisc, 18, "L")) - 1
+            bTopmost = (GetValue(dtMisc, 19) = "T")
+            bAutoCheck = (GetValue(dtMisc, 20) = "T")
 
         Catch ex As Exception
             LogError(ex)

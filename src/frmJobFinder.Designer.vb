@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmJobFinder
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -868,4 +884,98 @@ Partial Class frmJobFinder
     End Sub
 
 
+    Friend WithEvents tmrTopMostEnd As System.Windows.Forms.Timer
+    Friend WithEvents cmsResults As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmRemoveResults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmClearResults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmEditResults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlScrollListOuter As System.Windows.Forms.Panel
+    Friend WithEvents pnlScrollListInner As System.Windows.Forms.Panel
+    Friend WithEvents tmrCloseTabList As System.Windows.Forms.Timer
+    Friend WithEvents tmrScrollTab As System.Windows.Forms.Timer
+    Friend WithEvents tmrFirstPaint As System.Windows.Forms.Timer
+    Friend WithEvents pnlResultsMain As System.Windows.Forms.Panel
+    Friend WithEvents pnlTabs As System.Windows.Forms.Panel
+    Friend WithEvents pnlTabDivider As System.Windows.Forms.Panel
+    Friend WithEvents pnlTabsOuter As System.Windows.Forms.Panel
+    Friend WithEvents pnlTabBar As System.Windows.Forms.Panel
+    Friend WithEvents pnlTabsInner As System.Windows.Forms.Panel
+    Friend WithEvents tsResults As System.Windows.Forms.ToolStrip
+    Friend WithEvents tscTargets As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents txtScrollFocus As System.Windows.Forms.TextBox
+    Friend WithEvents tsbBack As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbForward As System.Windows.Forms.ToolStripButton
+    Friend WithEvents pnlTop As System.Windows.Forms.Panel
+    Friend WithEvents pbTop As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlBottom As System.Windows.Forms.Panel
+    Friend WithEvents pbBottom As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlResizer As System.Windows.Forms.Panel
+    Friend WithEvents tssToBrowser As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents tsmDefaultBrowseExplorer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDefaultBrowseFireFox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDefaultBrowseOpera As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlResultsFixed As System.Windows.Forms.Panel
+    Friend WithEvents pnlSearchForm As System.Windows.Forms.Panel
+    Friend WithEvents lblFormBorder As System.Windows.Forms.Label
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents pnlMenu As System.Windows.Forms.Panel
+    Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents tsmFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmOpenSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSaveSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Sep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlProgress As System.Windows.Forms.Panel
+    Friend WithEvents btnStopSearch As System.Windows.Forms.Button
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents cmsFields As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmRemoveField As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmClearFields As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmEditFields As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlTopRight As System.Windows.Forms.Panel
+    Friend WithEvents tsTopRight As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlBrowser As System.Windows.Forms.Panel
+    Friend WithEvents pnlCloseTab As System.Windows.Forms.Panel
+    Friend WithEvents lblCloseTab As System.Windows.Forms.Label
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsmDefaultBrowseFlock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDefaultBrowseChrome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbRefind As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbMinimize As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmPrintCurrentTab As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmPrintSelection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmPrintPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSendLink As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmResults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmResultsLocal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmResultsExplorer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmResultsFireFox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmResultsOpera As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmResultsFlock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmResultsChrome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmChooseSites As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmBlockPopups As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmStayOnTop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAutoFind As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmCheckForUpdates As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmCheckOnStartup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmCheckNow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrAutoStart As System.Windows.Forms.Timer
+    Friend WithEvents ttProgress As System.Windows.Forms.ToolTip
+    Friend WithEvents tmrLaunch As System.Windows.Forms.Timer
+    Friend WithEvents pdPrint As System.Drawing.Printing.PrintDocument
+    Friend WithEvents dlgPrint As System.Windows.Forms.PrintDialog
 End Class
