@@ -35,6 +35,8 @@ Public Class frmJobFinder
             ResultsCache = New Collection
             RestoreCache()
             ShowOptions()
+            'the panels scaled to the font after the first Resize
+            frmJobFinder_Resize(sender, e)
 
             tmrAutoStart.Enabled = bAutoFind
             If bAutoCheck Then CheckForUpdates(False)
@@ -111,6 +113,11 @@ Public Class frmJobFinder
             tscTargets.Items.Add(rce)
             ShowResults(rce, ResultsDest)
             tscTargets.SelectedItem = rce
+            If ResultsDest = BrowserTypes.BT_LOCAL Then
+                pnlProgress.Visible = True
+                pnlProgress.BringToFront()
+                ShowProgress()
+            End If
 
         Catch ex As Exception
             LogError(ex)
@@ -136,6 +143,7 @@ Public Class frmJobFinder
     Private Sub ShowResults(ByVal rce As ResultCacheEntry, ByVal Dest As BrowserTypes)
         Try
             CurrentEntry = rce
+            ClearTabs()
             If Dest <> BrowserTypes.BT_LOCAL Then
                 For Each wrp As WebResultPage In rce.WebResultPages
                     LaunchBrowser(Dest, wrp.URL)
@@ -143,14 +151,10 @@ Public Class frmJobFinder
                 Exit Sub
             End If
 
-            ClearTabs()
             For Each wrp As WebResultPage In rce.WebResultPages
                 AddTab(wrp)
             Next
             If pnlTabsInner.Controls.Count > 0 Then ShowTab(pnlTabsInner.Controls(0))
-            pnlProgress.Visible = True
-            pnlProgress.BringToFront()
-            ShowProgress()
 
         Catch ex As Exception
             LogError(ex)
@@ -185,8 +189,8 @@ Public Class frmJobFinder
             pnlBrowser.Controls.Add(wb)
 
             lblTab.Text = wrp.Provider
-            lblTab.AutoSize = True
-            lblTab.Padding = New Padding(6, 4, 6, 4)
+            lblTab.Size = New Size(TextRenderer.MeasureText(wrp.Provider, lblTab.Font).Width + 12, pnlTabsInner.Height - 1)
+            lblTab.TextAlign = ContentAlignment.MiddleCenter
             lblTab.BorderStyle = BorderStyle.FixedSingle
             lblTab.BackColor = Color.Gainsboro
             lblTab.Tag = wb
@@ -447,7 +451,7 @@ Public Class frmJobFinder
             Dim sMailTo As String = "mailto:?subject=" & Uri.EscapeDataString(lblCurrentTab.Text) & "&body=" & Uri.EscapeDataString(CurrentURL)
             'Mono hands no address to the desktop's opener by itself
             If Environment.OSVersion.Platform = PlatformID.Unix Then
-                Process.Start("xdg-open",  & sMailTo & )
+                Process.Start("xdg-open", """" & sMailTo & """")
             Else
                 Process.Start(sMailTo)
             End If
@@ -510,6 +514,8 @@ Public Class frmJobFinder
     Private Sub tsmChooseSites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmChooseSites.Click
         Try
             My.Forms.frmChooseProviders.ShowDialog(Me)
+            'Mono leaves the owner disabled when a dialog ends by hiding
+            Me.Enabled = True
             SetCurrentProviders()
         Catch ex As Exception
             LogError(ex)
