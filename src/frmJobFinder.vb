@@ -297,11 +297,19 @@ Public Class frmJobFinder
     End Sub
 
     Private Sub tsbBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBack.Click
-        If Not CurrentBrowser() Is Nothing Then CurrentBrowser.GoBack()
+        Try
+            If Not CurrentBrowser() Is Nothing Then CurrentBrowser.GoBack()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
     End Sub
 
     Private Sub tsbForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbForward.Click
-        If Not CurrentBrowser() Is Nothing Then CurrentBrowser.GoForward()
+        Try
+            If Not CurrentBrowser() Is Nothing Then CurrentBrowser.GoForward()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
     End Sub
 
     '//the search leaves the list, the cache and the cache folder
@@ -421,11 +429,19 @@ Public Class frmJobFinder
     End Sub
 
     Private Sub tsmPrintCurrentTab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmPrintCurrentTab.Click
-        If Not CurrentBrowser() Is Nothing Then CurrentBrowser.ShowPrintDialog()
+        Try
+            If Not CurrentBrowser() Is Nothing Then CurrentBrowser.ShowPrintDialog()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
     End Sub
 
     Private Sub tsmPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmPrintPreview.Click
-        If Not CurrentBrowser() Is Nothing Then CurrentBrowser.ShowPrintPreviewDialog()
+        Try
+            If Not CurrentBrowser() Is Nothing Then CurrentBrowser.ShowPrintPreviewDialog()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
     End Sub
 
     Private Sub tsmPrintSelection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmPrintSelection.Click
