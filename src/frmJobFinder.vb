@@ -620,7 +620,9 @@ Public Class frmJobFinder
     End Sub
 
     Private Sub pnlResizer_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlResizer.MouseMove
-        If e.Button = MouseButtons.Left Then Me.Size += New Size(e.X - ptDragStart.X, e.Y - ptDragStart.Y)
+        If e.Button = MouseButtons.Left Then
+            Me.Size = New Size(Math.Max(Me.Width + e.X - ptDragStart.X, Me.MinimumSize.Width), Math.Max(Me.Height + e.Y - ptDragStart.Y, Me.MinimumSize.Height))
+        End If
     End Sub
 
     '//the panels are not docked: they follow the window's size
