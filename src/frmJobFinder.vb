@@ -98,11 +98,12 @@ Public Class frmJobFinder
             Dim rce As New ResultCacheEntry
             rce.Added = Format(Now, "yyyy-MM-dd HH:mm:ss")
             For Each cbo As ComboBox In CurrentSearchForm.Panes(1).Fields
-                GetType(ResultCacheEntry).GetField(Mid(cbo.Name, 4)).SetValue(rce, Trim(cbo.Text))
-                If cbo.DropDownStyle = ComboBoxStyle.DropDown And Trim(cbo.Text) <> Nothing Then
+                Dim sText As String = Trim(cbo.Text)
+                EntryField(cbo).SetValue(rce, sText)
+                If cbo.DropDownStyle = ComboBoxStyle.DropDown And sText <> Nothing Then
                     'the words join the field's list once
-                    If Not cbo.Items.Contains(Trim(cbo.Text)) Then cbo.Items.Insert(0, Trim(cbo.Text))
-                    cbo.SelectedIndex = cbo.Items.IndexOf(Trim(cbo.Text))
+                    If Not cbo.Items.Contains(sText) Then cbo.Items.Insert(0, sText)
+                    cbo.SelectedIndex = cbo.Items.IndexOf(sText)
                 End If
             Next
             For Each prv As Provider In CurrentProviders
@@ -123,6 +124,11 @@ Public Class frmJobFinder
             LogError(ex)
         End Try
     End Sub
+
+    '//the entry's member that a field fills: txtAllWords fills AllWords
+    Private Function EntryField(ByVal cbo As ComboBox) As System.Reflection.FieldInfo
+        Return GetType(ResultCacheEntry).GetField(Mid(cbo.Name, 4))
+    End Function
 
     '//the site's URL template with each {Field} replaced by the entry's value
     Friend Function FillURL(ByVal sTemplate As String, ByVal rce As ResultCacheEntry) As String
@@ -288,7 +294,7 @@ Public Class frmJobFinder
             Dim rce As ResultCacheEntry = tscTargets.SelectedItem
             If rce Is Nothing Then Exit Sub
             For Each cbo As ComboBox In CurrentSearchForm.Panes(1).Fields
-                cbo.Text = GetType(ResultCacheEntry).GetField(Mid(cbo.Name, 4)).GetValue(rce)
+                cbo.Text = EntryField(cbo).GetValue(rce)
             Next
             btnSearch_Click(sender, e)
         Catch ex As Exception
