@@ -1,5 +1,7 @@
 Module Data
     Private CacheTargetIndex As Short = -1
+    '//the typed fields whose words are kept in a table of their own name; txtAllWords uses "Finds"
+    Private ReadOnly sWordFields() As String = {"txtNoneWords", "txtInTitle", "txtCity", "txtZip"}
 
     Public Sub SaveSearchProviders()
         Try
@@ -257,6 +259,12 @@ Module Data
         Dim dsConfig As DataSet = MakeUserDataSet()
         Try
             SaveMisc(dsConfig)
+            'the words in each typed field's list
+            SaveCboWords(dsConfig.Tables("Finds"), FindControl("txtAllWords", My.Forms.frmJobFinder.pnlSearchForm))
+            For Each sField As String In sWordFields
+                dsConfig.Tables.Add(MakeValueTable(sField))
+                SaveCboWords(dsConfig.Tables(sField), FindControl(sField, My.Forms.frmJobFinder.pnlSearchForm))
+            Next
             dsConfig.WriteXml(sAppPath & "UserData.XML")
 
         Catch ex As Exception
@@ -385,7 +393,26 @@ Module Data
             If Dir(sAppPath & "UserData.XML") = Nothing Then Exit Sub
 
             dsConfig.ReadXml(sAppPath & "UserData.XML")
+            LoadCboWords(dsConfig.Tables("Finds"), "txtAllWords")
+            For Each sField As String In sWordFields
+                LoadCboWords(dsConfig.Tables(sField), sField)
+            Next
             LoadMisc(dsConfig)
+
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    '//puts the saved words back into a typed field's list
+    Private Sub LoadCboWords(ByVal dtWords As DataTable, ByVal FieldName As String)
+        Try
+            'a file saved without the words has no such table
+            If dtWords Is Nothing Then Exit Sub
+            Dim cbo As ComboBox = FindControl(FieldName, My.Forms.frmJobFinder.pnlSearchForm)
+            For Each drWord As DataRow In dtWords.Rows
+                cbo.Items.Add(ColValue(drWord, "V"))
+            Next
 
         Catch ex As Exception
             LogError(ex)

@@ -41,19 +41,20 @@ Public Class OptionsTests
     <Fact>
     Sub AutoFindFindsOnceAfterStartWithTheRestoredFields()
         Dim frm As frmJobFinder = StartProgram()
-        Field(frm, "cboState").SelectedItem = "OH"
         frm.tsmAutoFind.PerformClick()
         Assert.True(frm.tsmAutoFind.Checked)
+        Find(frm, "welder")
 
         frm = Restart(frm)
         Assert.True(frm.tmrAutoStart.Enabled)
         Dim dtEnd As Date = Now.AddSeconds(8)
-        While frm.tscTargets.Items.Count = 0 And Now < dtEnd
+        While frm.tscTargets.Items.Count = 1 And Now < dtEnd
             Application.DoEvents()
             Threading.Thread.Sleep(50)
         End While
-        Assert.Equal(1, frm.tscTargets.Items.Count)
-        Assert.Equal("OH", CType(frm.tscTargets.SelectedItem, ResultCacheEntry).State)
+        Assert.Equal(2, frm.tscTargets.Items.Count)
+        Dim rce As ResultCacheEntry = frm.tscTargets.SelectedItem
+        Assert.Equal({"welder", "Columbus", "OH"}, {rce.AllWords, rce.City, rce.State})
         Assert.False(frm.tmrAutoStart.Enabled)
         frm.Close()
     End Sub
