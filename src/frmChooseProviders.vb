@@ -40,12 +40,18 @@ Public Class frmChooseProviders
 
     Private Sub frmChooseProviders_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Try
-            ' The panel is neither docked nor anchored, so it is sized by hand from the outer form
-            ' size; a form 322 by 300 gives a panel 306 by 222.
-            pnlProviders.Size = New Size(Me.Width - 16, Me.Height - 78)
+            ' The panel is neither docked nor anchored, so it is sized by hand: as wide as the client
+            ' area less its left margin on both sides, and from the outer height; a form 300 high
+            ' gives a panel 222 high.
+            pnlProviders.Size = New Size(Me.ClientSize.Width - 2 * pnlProviders.Left, Me.Height - 78)
         Catch ex As Exception
             LogError(ex, Nothing, Nothing)
         End Try
+    End Sub
+
+    Private Sub frmChooseProviders_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'the panel scaled to the font after the first Resize
+        frmChooseProviders_Resize(sender, e)
     End Sub
 
     ''' <summary>

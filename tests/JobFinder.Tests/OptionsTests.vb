@@ -3,7 +3,9 @@ Public Class OptionsTests
     <Fact>
     Sub ChooseSitesKeepsTheCheckedSitesForFindAndRestart()
         Dim frm As frmJobFinder = StartProgram()
+        Dim iRightMargin As Integer
         OnDialog(Sub(dlg)
+                     iRightMargin = dlg.ClientSize.Width - Chooser.pnlProviders.Right
                      Chooser.btnAllOff.PerformClick()
                      Chooser.btnReverse.PerformClick()
                      Chooser.lvwProviders.Items(1).Checked = False
@@ -11,6 +13,7 @@ Public Class OptionsTests
                      Chooser.btnDone.PerformClick()
                  End Sub)
         frm.tsmChooseSites.PerformClick()
+        Assert.Equal(Chooser.pnlProviders.Left, iRightMargin)
         Assert.True(frm.Enabled)
         Dim sOn() As String = JobProviders.Cast(Of Provider).Where(Function(p, i) i <> 1 And i <> 3).Select(Function(p) p.Name).ToArray
         Assert.Equal(sOn, CurrentProviders.Cast(Of Provider).Select(Function(p) p.Name).ToArray)
