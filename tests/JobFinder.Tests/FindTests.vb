@@ -82,6 +82,7 @@ Public Class FindTests
         Find(frm, "nurse")
         frm.tsmDefaultBrowseOpera.PerformClick()
         Assert.Equal(BrowserTypes.BT_OPERA, DefaultBrowser)
+        Assert.Equal({"opera " & frm.CurrentURL}, Handed(sHanded, 1))
         frm.tsmDefaultBrowseChrome.PerformClick()
         Assert.Equal({"opera " & frm.CurrentURL, "chrome " & frm.CurrentURL}, Handed(sHanded, 2))
         frm.Close()
