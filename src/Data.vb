@@ -296,17 +296,17 @@ Module Data
 
             'which browser do we use
             Select Case DefaultBrowser
-                ' Only DefaultBrowser values 1 to 5 write a row; any other value writes none and
-                ' every later Misc row moves up one place.
-                Case 1
+                ' Only DefaultBrowser values BT_IE to BT_CHROME write a row; any other value writes
+                ' none and every later Misc row moves up one place.
+                Case BrowserTypes.BT_IE
                     dtMisc.Rows.Add("E")
-                Case 2
+                Case BrowserTypes.BT_FIREFOX
                     dtMisc.Rows.Add("F")
-                Case 3
+                Case BrowserTypes.BT_OPERA
                     dtMisc.Rows.Add("O")
-                Case 4
+                Case BrowserTypes.BT_KONQ
                     dtMisc.Rows.Add("K")
-                Case 5
+                Case BrowserTypes.BT_CHROME
                     dtMisc.Rows.Add("C")
             End Select
 
@@ -374,9 +374,7 @@ Module Data
 
     Private Sub SaveFieldIndex(ByVal FieldName As String, ByVal dtMisc As DataTable)
         Try
-            Dim cbo As ComboBox
-            Dim ctrl As Control = FindControl(FieldName, My.Forms.frmJobFinder.pnlSearchForm)
-            cbo = ctrl
+            Dim cbo As ComboBox = FindControl(FieldName, My.Forms.frmJobFinder.pnlSearchForm)
             ' If the control is missing or is not a ComboBox, the error is logged and no row is
             ' added, which shifts the rows that follow.
             dtMisc.Rows.Add(cbo.SelectedIndex)
